@@ -21,6 +21,8 @@ Public Class EMRecords
     Public SiteCode As Int32
     Public DB As String
 
-    Public Sub ToReturnCSV()
-    End Sub
+    Public Function ToReturnCSV() As String
+        Return String.Join(",", ID, TestID, Source, IP, PanelID, DaliLoop, Code, Description, Location, Status,
+                           StatusTime, DeviceType, TestDate, Result, Level, SiteCode, DB)
+    End Function
 End Class
