@@ -1,5 +1,3 @@
-Imports Xunit
-
 Public Class JobTests
     <Fact>
     Public Sub CleanReservedCharactersDropsEachReservedCharacterFromNameAndNotes()
