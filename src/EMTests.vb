@@ -24,7 +24,7 @@ Public Class EMTests
                 Case ">"
                 Case "<"
                 Case "'"
-                Case Chr(34)
+                Case ControlChars.Quote
                 Case "&"
                 Case "%"
                 Case Else
