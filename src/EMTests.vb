@@ -17,10 +17,10 @@ Public Class EMTests
 
     Function StripReservedCharacters(ByVal sText As String) As String
         Dim sReturn As String = String.Empty
-        For Each s As Char In sText
+        For Each c As Char In sText
             ' Empty Case branches drop that character and all others keep their order, so "a<b>&c"
             ' becomes "abc".
-            Select Case s
+            Select Case c
                 Case ">"
                 Case "<"
                 Case "'"
@@ -28,7 +28,7 @@ Public Class EMTests
                 Case "&"
                 Case "%"
                 Case Else
-                    sReturn &= s
+                    sReturn &= c
             End Select
         Next
         Return sReturn
